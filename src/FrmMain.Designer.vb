@@ -153,7 +153,7 @@ Partial Class FrmMain
         Me.lblCoreStatus.Name = "lblCoreStatus"
         Me.lblCoreStatus.Size = New System.Drawing.Size(184, 62)
         Me.lblCoreStatus.TabIndex = 166
-        Me.lblCoreStatus.Tag = "Core Status: %s"
+        Me.lblCoreStatus.Tag = "Core Status: {0}"
         Me.lblCoreStatus.Text = "Core Status : Not Connected"
         Me.lblCoreStatus.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -372,7 +372,7 @@ Partial Class FrmMain
         Me.lblTotalItems.Name = "lblTotalItems"
         Me.lblTotalItems.Size = New System.Drawing.Size(265, 38)
         Me.lblTotalItems.TabIndex = 184
-        Me.lblTotalItems.Tag = "Scans ExpectedL%d"
+        Me.lblTotalItems.Tag = "Scans Expected: {0}"
         Me.lblTotalItems.Text = "Scans Expected: 0"
         '
         'lblExpectedScans
@@ -384,7 +384,7 @@ Partial Class FrmMain
         Me.lblExpectedScans.Name = "lblExpectedScans"
         Me.lblExpectedScans.Size = New System.Drawing.Size(262, 38)
         Me.lblExpectedScans.TabIndex = 182
-        Me.lblExpectedScans.Tag = "Total ItemsL%d"
+        Me.lblExpectedScans.Tag = "Total Items: {0}"
         Me.lblExpectedScans.Text = "Total Items: 0"
         '
         'colSuccess

@@ -1,7 +1,7 @@
-Imports NorthernApex
-Imports NorthernApex.Logger
-Imports NorthernApex.Utility
-Imports NorthernApex.DorreLio.Core
+Imports RenleTro
+Imports RenleTro.Logger
+Imports RenleTro.Utility
+Imports RenleTro.DorreLio.Core
 
 ''' <summary>
 ''' Station screen. Every scan change ends in CalculateTotals, which recolours the two counters from
@@ -585,7 +585,7 @@ Public Class FrmMain
 
                 Dim PasswordResult As DialogResult = PasswordForm.ShowDialog()
                 ' Verify password was entered correctly
-                If PasswordResult = Windows.Forms.DialogResult.OK Then
+                If PasswordResult = DialogResult.OK Then
                     ' Verify password is correct compared to the saved password
                     If (Security.EncryptStringSHA256(PasswordForm.Password) = EncryptedValidPassword) Then
                         RtnValue = True

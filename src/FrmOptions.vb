@@ -60,12 +60,12 @@ Public Class FrmOptions
         ' until all of them pass.
         If OptionsValidateAndSave() Then
             SaveOptions()
-            DialogResult = Windows.Forms.DialogResult.OK
+            DialogResult = DialogResult.OK
         End If
     End Sub
 
     Private Sub btnCancel_Click(ByVal c As Object, ByVal e As EventArgs) Handles btnCancel.Click
-        DialogResult = Windows.Forms.DialogResult.Cancel
+        DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub btnPanel_Click(ByVal c As Object, ByVal e As EventArgs) Handles btnGeneral.Click, btnSecurity.Click

@@ -268,7 +268,7 @@ Public Class FrmReport
                 Dim selectedRowData As dsTagData.TagDataRow = CType(CType(Me.gvReportList.GetRow(selectedRowIndexAry(0)), DataRowView).Row, dsTagData.TagDataRow)
 
                 Dim selectedTagId As String = Me.gvReportList.GetRowCellValue(selectedRowIndexAry(0), Me.col_Id)
-                Dim selectedJobNum As String = Me.gvReportList.GetRowCellValue(selectedRowIndexAry(0), Me.colAssembly)
+                Dim selectedJobNum As String = selectedRowData.JobNbr
                 Dim selectedAssembly As String = Me.gvReportList.GetRowCellValue(selectedRowIndexAry(0), Me.colAssembly)
                 Dim selectedComponent As String = Me.gvReportList.GetRowCellValue(selectedRowIndexAry(0), Me.colComponent)
                 Dim selectedType As String = Me.gvReportList.GetRowCellValue(selectedRowIndexAry(0), Me.colType)

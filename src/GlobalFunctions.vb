@@ -9,8 +9,8 @@ Module GlobalFunctions
             dir = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
             ' Company and product names become folder names here, so characters not allowed in
             ' file names are removed first.
-            dir = IO.Path.Combine(dir, Misc.RemoveIllegalCharsInFileName(My.Application.Info.CompanyName))
-            dir = IO.Path.Combine(dir, Misc.RemoveIllegalCharsInFileName(My.Application.Info.ProductName))
+            dir = IO.Path.Combine(dir, GlobalFunctions.RemoveInvalidFileNameChars(My.Application.Info.CompanyName))
+            dir = IO.Path.Combine(dir, GlobalFunctions.RemoveInvalidFileNameChars(My.Application.Info.ProductName))
         End If
         Return dir
     End Function
