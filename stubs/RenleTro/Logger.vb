@@ -116,7 +116,7 @@ Namespace RenleTro.Logger
             Try
                 message = String.Format(If(format, ""), If(args, New Object() {}))
                 If args IsNot Nothing AndAlso args.Length > 0 AndAlso Not message.Contains("{") AndAlso message = format Then
-                    message &= String.Join(" ", args)
+                    message &= " " & String.Join(" ", args)
                 End If
             Catch ex As FormatException
                 ' A bad format string must not stop the message, so it is written as given.
