@@ -83,11 +83,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event RowStyle As RowStyleEventHandler
         Public Event RowClick As RowClickEventHandler
 
-        Public Sub New()
-            Columns = New GridColumnCollection(Me)
-        End Sub
-
-        Public ReadOnly Property Columns As GridColumnCollection
+        Public ReadOnly Property Columns As New GridColumnCollection
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsEditForm As New GridOptionsEditForm
