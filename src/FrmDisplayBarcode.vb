@@ -13,7 +13,9 @@ Public Class FrmDisplayBarcode
             Dim writer As New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.CODE_128}
             writer.Options.Width = picBarcode.Width
             writer.Options.Height = picBarcode.Height
-            picBarcode.Image = writer.Write(BarcodeText)
+            ' Mono draws nothing for a 24-bit image the size of the box, as the writer makes: its
+            ' 32-bit copy is drawn.
+            picBarcode.Image = New Bitmap(writer.Write(BarcodeText))
         End If
     End Sub
 

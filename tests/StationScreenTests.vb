@@ -128,12 +128,21 @@ Public Class StationScreenTests
                           Dim decoded As ZXing.Result = Nothing
                           WhenShown(Of FrmDisplayBarcode)(Sub(barcode)
                                                               shownText = barcode.lblBarcodeText.Text
-                                                              decoded = New ZXing.BarcodeReader().Decode(CType(barcode.picBarcode.Image, Bitmap))
+                                                              ' Read the bars off the screen, as drawn.
+                                                              barcode.Refresh()
+                                                              Dim box As Rectangle = barcode.picBarcode.RectangleToScreen(barcode.picBarcode.ClientRectangle)
+                                                              Using shown As New Bitmap(box.Width, box.Height)
+                                                                  Using screen As Graphics = Graphics.FromImage(shown)
+                                                                      screen.CopyFromScreen(box.Location, Point.Empty, box.Size)
+                                                                  End Using
+                                                                  decoded = New ZXing.BarcodeReader().Decode(shown)
+                                                              End Using
                                                               barcode.btnClose.PerformClick()
                                                           End Sub)
                           main.mnuBarcode.PerformClick()
 
                           Assert.False(String.IsNullOrEmpty(shownText))
+                          Assert.NotNull(decoded)
                           Assert.Equal(ZXing.BarcodeFormat.CODE_128, decoded.BarcodeFormat)
                           Assert.Equal(shownText, decoded.Text)
                           main.Close()
