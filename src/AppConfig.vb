@@ -114,6 +114,9 @@ Public Class AppConfig
         CoreEndPointName = m_DefaultCoreEndPointName
         StationName = m_DefaultStationName
 
+        G400IPAddress = DefaultG400IPAddress
+        G400IPPort = m_DefaultG400IPPort
+
         PrinterIPAddress = m_DefaultPrinterIPAddress
 
         MessageTimeOut_Seconds = 10

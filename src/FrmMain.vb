@@ -322,7 +322,6 @@ Public Class FrmMain
                     ' A False return skips that suffix without error.
                     If core.Ship_LoadItem(Mtag.JobNbr, suffix, LR) Then
                         Dim params As List(Of AssetMaster) = LR.AssetList
-                        intNbrLoaded = intNbrLoaded + params.Count
                         params = Sort(params)
                         For Each parameter As AssetMaster In params
                             ' Blank or "Unassigned" types get a default from the suffix. Unknown
@@ -340,9 +339,8 @@ Public Class FrmMain
                             End If
                             Dim row As dsTagData.TagDataRow
                             row = uData.TagData.NewTagDataRow
-                            ' _Id holds RFIDEPC as sent, but scans are located by the shortened
-                            ' tagID. Both must be in the same form to match.
-                            row._Id = parameter.RFIDEPC
+                            ' _Id is shortened as tagID is, so scans locate the row.
+                            row._Id = parameter.RFIDEPC.Substring(parameter.RFIDEPC.IndexOf("E") + 1)
                             row.JobNbr = parameter.JobNbr
                             row._Assembly = parameter.Assembly
                             row.Component = parameter.Component
@@ -362,11 +360,12 @@ Public Class FrmMain
                     End If
 
                 Next
-                ' Rows are buffered and added together, so an exception while fetching or sorting
-                ' adds none of them.
+                ' Rows are buffered, then added and counted together, so an exception while
+                ' fetching or sorting adds and counts none of them.
                 For Each row In lstRows
                     uData.TagData.AddTagDataRow(row)
                 Next
+                intNbrLoaded = intNbrLoaded + lstRows.Count
                 uData.TagData.AcceptChanges()
                 ' This is set even when no suffix returned data, so an empty load sheet is not
                 ' requested again until Clear.
@@ -467,9 +466,9 @@ Public Class FrmMain
                             End If
                         Next character
 
-                        ' An Assembly with no digits, or with more digits than fit in Integer,
-                        ' throws here and ends the whole load-sheet pull.
-                        Dim elementAVal As Integer = Integer.Parse(strValue)
+                        ' An Assembly with no digits sorts as 0. One with more digits than fit in
+                        ' Integer throws here and ends the whole load-sheet pull.
+                        Dim elementAVal As Integer = Integer.Parse("0" & strValue)
                         strValue = ""
 
                         strLetter = ""
@@ -482,7 +481,7 @@ Public Class FrmMain
                         Next character
 
 
-                        Dim elementBVal As Integer = Integer.Parse(strValue)
+                        Dim elementBVal As Integer = Integer.Parse("0" & strValue)
 
                         Return elementAVal.CompareTo(elementBVal)
                     End Function)

@@ -101,7 +101,7 @@ Public Class FrmReport
                             ' assembly's last letter: A gives 1, B gives 3, D gives 2, anything
                             ' else 15. For example, "12B" with Type "" becomes "3", which maps to
                             ' "Tube".
-                            If AssetRow.Type = "" Or AssetRow.Type.Length <= 2 Then
+                            If AssetRow.Type = "" OrElse AssetRow.Type.Length <= 2 Then
                                 If lastchar = "A" Then
                                     AssetRow.Type = 1
                                 ElseIf lastchar = "B" Then
@@ -128,7 +128,7 @@ Public Class FrmReport
                                 Dim sStr As String = ""
                                 ' For non-tube parts the component is all digits of the assembly
                                 ' joined together. For example, "A12B3" gives 123. An assembly
-                                ' with no digits makes Integer.Parse throw and ends the load.
+                                ' with no digits gives 0.
                                 For Each c As Char In AssetRow.Assembly
                                     If Char.IsDigit(c) Then
                                         sNum += c
@@ -138,7 +138,7 @@ Public Class FrmReport
                                 Next
 
 
-                                Dim iNum As Integer = Integer.Parse(sNum)
+                                Dim iNum As Integer = Integer.Parse("0" & sNum)
 
 
                                 newAssetRow.Component = iNum
@@ -281,7 +281,7 @@ Public Class FrmReport
             End If
 
         Catch ex As Exception
-
+            AppLogger.LogMsg(LogLevel.Error, "Form: {0}, Exception: {1}", Me.Text, ex.Message + ": " + ex.ToString)
         End Try
 
 

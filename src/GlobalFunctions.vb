@@ -19,7 +19,7 @@ Module GlobalFunctions
         Return ReplaceInvalidFileNameChars(inputString, String.Empty)
     End Function
 
-    Public Function ReplaceInvalidFileNameChars(inputString As String, replacementChar As Char) As String
+    Public Function ReplaceInvalidFileNameChars(inputString As String, replacementChar As String) As String
         ' Aggregate starts from inputString and replaces each invalid character in turn. For
         ' example, "a:b" with "_" gives "a_b". A null inputString throws on the first Replace.
         Return System.IO.Path.GetInvalidFileNameChars() _

@@ -34,10 +34,12 @@ Public Class ReportTests
                        report.txtJobNum.Text = "12345"
                        report.btnSearch.PerformClick()
 
-                       Assert.Equal(6, grid.RowCount)
-                       ' Types come from the assembly's letter; tubes keep their component and size.
-                       Assert.Equal({"Unknown", "U-Channel", "Angle", "Tube"}, {"12C", "15D", "11A", "16B"}.Select(Function(a) cell(a, "Type")))
+                       Assert.Equal(7, grid.RowCount)
+                       ' Short types come from the assembly's letter, and a named type stays; tubes
+                       ' keep their component and size.
+                       Assert.Equal({"Unknown", "U-Channel", "Angle", "Tube", "Gusset"}, {"12C", "15D", "11A", "16B", "D"}.Select(Function(a) cell(a, "Type")))
                        Assert.Equal("12", cell("12C", "Component"))
+                       Assert.Equal("0", cell("D", "Component"))
                        Assert.Equal(0D, cell("12C", "Height"))
                        Assert.Equal("2", cell("16B", "Component"))
                        Assert.Equal(72.0625D, cell("16B", "Height"))
@@ -52,7 +54,7 @@ Public Class ReportTests
 
                        report.txtJobNum.Text = "12345"
                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(report.txtJobNum, {New KeyPressEventArgs(ChrW(13))})
-                       Assert.Equal(6, grid.RowCount)
+                       Assert.Equal(7, grid.RowCount)
 
                        report.txtJobNum.Text = "99999"
                        report.btnSearch.PerformClick()
@@ -73,7 +75,7 @@ Public Class ReportTests
                                                      End Sub)
                        report.btnTagDetail.PerformClick()
 
-                       Assert.Equal({"Tag: 3012345001642000002072020303000", "Job #: 12345", "Assembly: 16B", "Component: 2", "Type: Tube"}, shown)
+                       Assert.Equal({"Tag: E3012345001642000002072020303000", "Job #: 12345", "Assembly: 16B", "Component: 2", "Type: Tube"}, shown)
                    End Sub)
     End Sub
 

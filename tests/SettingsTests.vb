@@ -57,6 +57,8 @@ Public Class SettingsTests
                                                         Return True
                                                     End Function)
                                 Assert.Equal("Tent 42", SettingsProbe.Fresh(Function(p) p.StationName()))
+                                ' The settings folder's names drop what a file name can't hold.
+                                Assert.Equal("ab", GlobalFunctions.RemoveInvalidFileNameChars("a/b"))
                             End Sub)
     End Sub
 
