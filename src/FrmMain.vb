@@ -20,7 +20,7 @@ Public Class FrmMain
     Private strStatusTextModem As String
     Private sngProgresLineLength As Single
 
-    Private strCurrentFilter As String
+    Private strAuthenticatedName As String
 
     Public Const EVENTLOGGER_SOURCE As String = "DorreLio.ShippingTents"
     Public Const EVENTLOGGER_LOGNAME As String = "DorreLio"
@@ -80,7 +80,7 @@ Public Class FrmMain
             core = New CoreClientControl(App.Configuration.CoreEndPointName, MyDeviceId)
 
             AppLogger.LogMsg(LogLevel.Warning, "CoreClientControl Instantiated for  Device Id: {0}", MyDeviceId)
-            AddHandler gvTags.RowStyle, New DevExpress.XtraGrid.Views.Grid.RowStyleEventHandler(AddressOf gvTags_RowStyle)
+            AddHandler gvTags.RowStyle, AddressOf gvTags_RowStyle
 
             ' Start the thread that handles data retrieval
             AddHandler core.AuthenticationChanged, AddressOf CoreClientAuthenticationChanged
@@ -143,12 +143,12 @@ Public Class FrmMain
 
 #Region "Validation"
 
-    Private Sub btnMenu_Click(c As Object, e As EventArgs) Handles btnMenu.Click
+    Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnMenu.Click
         ' The button is anchored bottom-right, so the menu opens upward from its top-left corner.
         cmsMenu.Show(btnMenu.PointToScreen(New Point(0, 0)), ToolStripDropDownDirection.AboveRight)
     End Sub
 
-    Private Sub btnClear_Click(c As Object, e As EventArgs) Handles btnClear.Click
+    Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
         uData.TagData.Clear()
         uData.TagData.AcceptChanges()
         ' The next "Ship" scan pulls a load sheet again.
@@ -170,7 +170,7 @@ Public Class FrmMain
     ''' <summary>
     ''' Handle the users commands.
     ''' </summary>
-    Private Sub mnuOptions_Click(c As Object, e As EventArgs) Handles mnuOptions.Click
+    Private Sub mnuOptions_Click(sender As Object, e As EventArgs) Handles mnuOptions.Click
         Try
 
 
@@ -190,7 +190,7 @@ Public Class FrmMain
                 ' what to reapply.
                 Dim strOldCoreEndPoint As String = App.Configuration.CoreEndPointName
                 Dim strOldStationName As String = App.Configuration.StationName
-                Dim strOldMaxTagsOnScreen As Integer = App.Configuration.Max_Tags_On_Screen
+                Dim intOldMaxTagsOnScreen As Integer = App.Configuration.Max_Tags_On_Screen
 
                 optionsForm.ShowDialog()
 
@@ -226,7 +226,7 @@ Public Class FrmMain
 
             If Not core Is Nothing AndAlso Not core.IsConnected Then
 
-                strCurrentFilter = ""
+                strAuthenticatedName = ""
 
                 lblCoreStatus.Text = String.Format(lblCoreStatus.Tag.ToString, "Not Connected")
                 lblCoreStatus.BackColor = Color.Red
@@ -241,21 +241,21 @@ Public Class FrmMain
 
 #Region "Tag Commands"
 
-    Private Sub BarCode_Click(c As Object, e As EventArgs) Handles mnuBarcode.Click
-        ' strCurrentFilter stays empty until an authentication succeeds. It is cleared when
+    Private Sub BarCode_Click(sender As Object, e As EventArgs) Handles mnuBarcode.Click
+        ' strAuthenticatedName stays empty until an authentication succeeds. It is cleared when
         ' options fail while disconnected.
-        Using ConnectionSettings As New FrmDisplayBarcode(strCurrentFilter)
-            ConnectionSettings.ShowDialog()
+        Using barcodeForm As New FrmDisplayBarcode(strAuthenticatedName)
+            barcodeForm.ShowDialog()
         End Using
     End Sub
 
-    Private Sub TagReport_Click(c As Object, e As EventArgs) Handles mnuTags.Click
-        Using ConnectionSettings As New FrmReport(core)
-            ConnectionSettings.ShowDialog()
+    Private Sub TagReport_Click(sender As Object, e As EventArgs) Handles mnuTags.Click
+        Using reportForm As New FrmReport(core)
+            reportForm.ShowDialog()
         End Using
     End Sub
 
-    Private Sub Exit_Click(c As Object, e As EventArgs) Handles mnuExit.Click
+    Private Sub Exit_Click(sender As Object, e As EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub
 #End Region
@@ -264,33 +264,33 @@ Public Class FrmMain
 #Region "Callbacks for the Agent and Core Tag Action"
 
 
-    Private Sub Item_ShippedHandler(q As ItemShippedResponse)
+    Private Sub Item_ShippedHandler(response As ItemShippedResponse)
         Try
             ' Check to see if we're on the ui thread. If not, hit it up again.
 
             If Me.InvokeRequired Then
                 ' BeginInvoke returns at once, and the scan is processed later on the UI thread.
-                Me.BeginInvoke(New ItemShippedDelegate(AddressOf Item_ShippedHandler), q)
+                Me.BeginInvoke(New ItemShippedDelegate(AddressOf Item_ShippedHandler), response)
                 Exit Sub
             End If
 
-            Dim test As String = ""
-            Dim Mtag As CabineTRACK.DorreLio.TagStructure.DorreLio128 = CabineTRACK.DorreLio.TagStructure.DorreLio128.TryConvertTagHexToDorreLio128(q.RFIDEPC)
+            Dim strTagType As String = ""
+            Dim Mtag As CabineTRACK.DorreLio.TagStructure.DorreLio128 = CabineTRACK.DorreLio.TagStructure.DorreLio128.TryConvertTagHexToDorreLio128(response.RFIDEPC)
             ' Keeps the text after the first "E", so "12E345" gives "345". With no "E", IndexOf is
             ' -1 and the whole string is kept.
-            Dim tagID As String = q.RFIDEPC.Substring(q.RFIDEPC.IndexOf("E") + 1)
+            Dim tagID As String = response.RFIDEPC.Substring(response.RFIDEPC.IndexOf("E") + 1)
             ' Types 1, 2, 3 and 15 map to display text. Any other type shows its number.
             Select Case Mtag.TagType
                 Case 1
-                    test = "180"
+                    strTagType = "180"
                 Case 2
-                    test = "256"
+                    strTagType = "256"
                 Case 3
-                    test = "360"
+                    strTagType = "360"
                 Case 15
-                    test = "Mfg"
+                    strTagType = "Mfg"
                 Case Else
-                    test = Mtag.TagType.ToString
+                    strTagType = Mtag.TagType.ToString
             End Select
 
 
@@ -301,7 +301,7 @@ Public Class FrmMain
 
             ' The load sheet is pulled only on the first "Ship" scan after start or Clear, and
             ' only for that tag's job. Later tags are matched against it.
-            If Not bShipReadCheck And q.ShipType = "Ship" Then
+            If Not bShipReadCheck And response.ShipType = "Ship" Then
                 Dim varSuffixes() As String = Nothing
                 Dim strRoleSuffixes As String = App.Configuration.Assembly_Suffixes
 
@@ -310,9 +310,9 @@ Public Class FrmMain
                 ' Both give AT and BA.
                 If strRoleSuffixes.Contains(",") Then
                     strRoleSuffixes = strRoleSuffixes.Replace(" ", "")
-                    varSuffixes = strRoleSuffixes.Split(CChar(","))
+                    varSuffixes = strRoleSuffixes.Split(","c)
                 Else
-                    varSuffixes = strRoleSuffixes.Split(CChar(" "))
+                    varSuffixes = strRoleSuffixes.Split(" "c)
                 End If
 
                 'now pull all items on Load Sheet
@@ -321,37 +321,37 @@ Public Class FrmMain
                     Dim LR As AssetMstrListResponse = Nothing
                     ' A False return skips that suffix without error.
                     If core.Ship_LoadItem(Mtag.JobNbr, suffix, LR) Then
-                        Dim params As List(Of AssetMaster) = LR.AssetList
-                        params = Sort(params)
-                        For Each parameter As AssetMaster In params
+                        Dim assets As List(Of AssetMaster) = LR.AssetList
+                        assets = Sort(assets)
+                        For Each asset As AssetMaster In assets
                             ' Blank or "Unassigned" types get a default from the suffix. Unknown
                             ' suffixes get "Mfg".
-                            If parameter.Type = "" Or parameter.Type = "Unassigned" Then
+                            If asset.Type = "" Or asset.Type = "Unassigned" Then
                                 If suffix = "AT" Then
-                                    parameter.Type = "256"
+                                    asset.Type = "256"
                                 ElseIf suffix = "BA" Then
-                                    parameter.Type = "360"
+                                    asset.Type = "360"
                                 ElseIf suffix = "CM" Then
-                                    parameter.Type = "256"
+                                    asset.Type = "256"
                                 Else
-                                    parameter.Type = "Mfg"
+                                    asset.Type = "Mfg"
                                 End If
                             End If
                             Dim row As dsTagData.TagDataRow
                             row = uData.TagData.NewTagDataRow
                             ' _Id is shortened as tagID is, so scans locate the row.
-                            row._Id = parameter.RFIDEPC.Substring(parameter.RFIDEPC.IndexOf("E") + 1)
-                            row.JobNbr = parameter.JobNbr
-                            row._Assembly = parameter.Assembly
-                            row.Component = parameter.Component
-                            row.Type = parameter.Type
-                            row.Height = parameter.Height
+                            row._Id = asset.RFIDEPC.Substring(asset.RFIDEPC.IndexOf("E") + 1)
+                            row.JobNbr = asset.JobNbr
+                            row._Assembly = asset.Assembly
+                            row.Component = asset.Component
+                            row.Type = asset.Type
+                            row.Height = asset.Height
                             row.Height = Decimal.Round(row.Height, 4)
-                            row.Width = parameter.Width
+                            row.Width = asset.Width
                             row.Width = Decimal.Round(row.Width, 4)
                             ' A load-sheet status other than "Ship" marks the row "Corrected" from
                             ' the start.
-                            row.ShippedSuccess = If(parameter.LoadStatus = "Ship", "Success", "Corrected")
+                            row.ShippedSuccess = If(asset.LoadStatus = "Ship", "Success", "Corrected")
                             row.Expected = True
                             row.EndEdit()
                             lstRows.Add(row)
@@ -377,22 +377,22 @@ Public Class FrmMain
             rowIndex = gvTags.LocateByValue("_Id", tagID)
             If rowIndex >= 0 Then
                 'Expected Item
-                If q.ShipType = "Ship" Then
+                If response.ShipType = "Ship" Then
                     gvTags.SetRowCellValue(rowIndex, "ShippedSuccess", "Success")
-                    gvTags.SetRowCellValue(rowIndex, "MobileStation", q.StationId)
-                ElseIf q.ShipType = "Load Sheet" Then
+                    gvTags.SetRowCellValue(rowIndex, "MobileStation", response.StationId)
+                ElseIf response.ShipType = "Load Sheet" Then
                     ' An expected row becomes "Corrected". An unexpected row with this tag is
                     ' removed instead.
                     If gvTags.GetRowCellValue(rowIndex, "Expected") = True Then
                         gvTags.SetRowCellValue(rowIndex, "ShippedSuccess", "Corrected")
-                        gvTags.SetRowCellValue(rowIndex, "MobileStation", q.StationId)
+                        gvTags.SetRowCellValue(rowIndex, "MobileStation", response.StationId)
                     Else
                         ' AcceptChanges right after DeleteRow removes the row from the table
                         ' rather than leaving it marked deleted.
                         gvTags.DeleteRow(rowIndex)
                         uData.TagData.AcceptChanges()
                     End If
-                ElseIf q.ShipType = "Report Not On Load Sheet" Then
+                ElseIf response.ShipType = "Report Not On Load Sheet" Then
 
                     ' The row is removed whether it came from the load sheet or from an earlier
                     ' unexpected scan.
@@ -403,7 +403,7 @@ Public Class FrmMain
                 'If Not in the List Already
             Else
                 ' Other ship types for a tag not in the grid change nothing.
-                If q.ShipType = "Report Not On Load Sheet" Then
+                If response.ShipType = "Report Not On Load Sheet" Then
 
 
                     Dim row As dsTagData.TagDataRow
@@ -413,14 +413,14 @@ Public Class FrmMain
                     row.JobNbr = Mtag.JobNbr
                     row._Assembly = Mtag.AssemblyPrefix.ToString & Mtag.AssemblySuffix
                     row.Component = Mtag.Component
-                    row.Type = test
+                    row.Type = strTagType
                     ' Inches plus 32nds, so HeightIN 24 and Height32nd 8 give 24.25. "/" divides
                     ' as floating point, so the fraction is kept.
                     row.Height = Mtag.HeightIN + Mtag.Height32nd / 32
                     row.Height = Decimal.Round(row.Height, 4)
                     row.Width = Mtag.WidthIN + Mtag.Width32nd / 32
                     row.Width = Decimal.Round(row.Width, 4)
-                    row.MobileStation = q.StationId
+                    row.MobileStation = response.StationId
                     row.ShippedSuccess = "Success"
                     row.Expected = False
                     row.EndEdit()
@@ -446,8 +446,8 @@ Public Class FrmMain
     ''' Sorts in place by the digits of Assembly and returns the same list. "A12" and "B3" compare
     ''' as 12 and 3, so "B3" comes first, and letters never affect the order.
     ''' </summary>
-    Private Function Sort(params As List(Of AssetMaster)) As List(Of AssetMaster)
-        params.Sort(Function(elementA As AssetMaster, elementB As AssetMaster)
+    Private Function Sort(assets As List(Of AssetMaster)) As List(Of AssetMaster)
+        assets.Sort(Function(elementA As AssetMaster, elementB As AssetMaster)
                         '
                         ' Parse the strings as integers and compare numerically
                         ' Don't trap errors here. Just let the runtime generate the exception
@@ -456,13 +456,10 @@ Public Class FrmMain
                         '   to be numeric and we don't want the letters to interfere.
                         '
                         Dim strValue As String = ""
-                        Dim strLetter As String = ""
 
                         For Each character As Char In elementA.Assembly
                             If Char.IsDigit(character) = True Then
                                 strValue = strValue & character
-                            Else
-                                strLetter = strLetter & character
                             End If
                         Next character
 
@@ -471,12 +468,9 @@ Public Class FrmMain
                         Dim elementAVal As Integer = Integer.Parse("0" & strValue)
                         strValue = ""
 
-                        strLetter = ""
                         For Each character As Char In elementB.Assembly
                             If Char.IsDigit(character) = True Then
                                 strValue = strValue & character
-                            Else
-                                strLetter = strLetter & character
                             End If
                         Next character
 
@@ -485,7 +479,7 @@ Public Class FrmMain
 
                         Return elementAVal.CompareTo(elementBVal)
                     End Function)
-        Return params
+        Return assets
     End Function
     ''' <summary>
     ''' Only "Success" rows are counted. "Corrected" rows count toward neither total.
@@ -673,7 +667,7 @@ Public Class FrmMain
                 lblCoreStatus.Text = String.Format(lblCoreStatus.Tag.ToString, "Auth Succeeded")
                 lblCoreStatus.BackColor = Color.LimeGreen
                 lblCoreStatus.ForeColor = Color.Black
-                strCurrentFilter = status.Name
+                strAuthenticatedName = status.Name
             Else
                 lblCoreStatus.Text = String.Format(lblCoreStatus.Tag.ToString, "Not Connected")
                 lblCoreStatus.BackColor = Color.Red

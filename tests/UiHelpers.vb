@@ -105,7 +105,7 @@ Friend Class TempCore
         main.Show()
         Assert.True(WaitFor(Function() main.lblCoreStatus.Text = "Core Status: Auth Succeeded"), main.lblCoreStatus.Text)
         ' The connection event turns the label green as well; the authenticated name comes after it.
-        Dim name As FieldInfo = GetType(FrmMain).GetField("strCurrentFilter", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim name As FieldInfo = GetType(FrmMain).GetField("strAuthenticatedName", BindingFlags.Instance Or BindingFlags.NonPublic)
         Assert.True(WaitFor(Function() Not String.IsNullOrEmpty(CStr(name.GetValue(main)))))
         Return main
     End Function
