@@ -55,7 +55,7 @@ Public Class FrmOptions
     End Sub
 
 
-    Private Sub btnOK_Click(ByVal c As Object, ByVal e As EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         ' Fields are checked in order and the first failure stops the save. Nothing is written
         ' until all of them pass.
         If OptionsValidateAndSave() Then
@@ -64,23 +64,23 @@ Public Class FrmOptions
         End If
     End Sub
 
-    Private Sub btnCancel_Click(ByVal c As Object, ByVal e As EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         DialogResult = DialogResult.Cancel
     End Sub
 
-    Private Sub btnPanel_Click(ByVal c As Object, ByVal e As EventArgs) Handles btnGeneral.Click, btnSecurity.Click
-        Dim btn As System.Windows.Forms.Button = TryCast(c, System.Windows.Forms.Button)
+    Private Sub btnPanel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGeneral.Click, btnSecurity.Click
+        Dim btn As System.Windows.Forms.Button = TryCast(sender, System.Windows.Forms.Button)
         ActivateButton(btn)
     End Sub
 
-    Private Sub btnSetNewPassword2_Click(ByVal c As Object, ByVal e As EventArgs) Handles btnSetNewPassword.Click
+    Private Sub btnSetNewPassword_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetNewPassword.Click
         ' The stored value is a SHA-256 hash, so the typed password is hashed before it is
         ' compared.
         If EncryptStringSHA256(txtCurrentPassword.Text) = App.Configuration.InstalledResourceCode Then
             If txtNewPassword1.Text = txtNewPassword2.Text Then
                 ' The change is written at once, so it stays even if the dialog is later
                 ' cancelled.
-                App.Configuration.InstalledResourceCode = EncryptStringSHA256(txtNewPassword1.Text).ToString
+                App.Configuration.InstalledResourceCode = EncryptStringSHA256(txtNewPassword1.Text)
                 App.Configuration.Write()
                 txtCurrentPassword.Text = Nothing
                 txtNewPassword1.Text = Nothing
@@ -100,41 +100,41 @@ Public Class FrmOptions
         ActivateTab(TryCast(Ctrl.Parent, TabPage), Nothing)
     End Sub
 
-    Private Sub ActivateTab(ByVal c As Button)
-        If c IsNot Nothing Then
+    Private Sub ActivateTab(ByVal button As Button)
+        If button IsNot Nothing Then
             ' Relies on the three-letter prefix naming rule, so "btnSecurity" maps to
             ' "tabSecurity". A menu button must have a tab page of the matching name, or nothing
             ' is shown.
-            Dim p As TabPage = TryCast(FindControl(tbcPanels, "tab" & c.Name.Substring(3)), TabPage)
-            ActivateTab(p, c)
+            Dim page As TabPage = TryCast(FindControl(tbcPanels, "tab" & button.Name.Substring(3)), TabPage)
+            ActivateTab(page, button)
         End If
     End Sub
 
-    Private Sub ActivateTab(ByVal c As TabPage, ByVal b As Button)
+    Private Sub ActivateTab(ByVal page As TabPage, ByVal button As Button)
         ' Reselecting the current page is skipped, so the title and selection are not redone on
         ' repeated clicks.
-        If c Is Nothing OrElse c.Equals(_CurrTabPage) Then Exit Sub
+        If page Is Nothing OrElse page.Equals(_CurrTabPage) Then Exit Sub
 
-        tbcPanels.SelectedTab = c
+        tbcPanels.SelectedTab = page
 
-        _CurrTabPage = c
+        _CurrTabPage = page
 
         'We might get here from the main screen which only knows about
         'the tab passed in. For other calls we know about both tab and
         'button, so don't waste cycles looking when we already have the
         'button passed in
-        If b Is Nothing Then
-            b = FindButtonByPanelWithinTableLayoutPanel(tlpMenu, GetButtonName(c))
+        If button Is Nothing Then
+            button = FindButtonByPanelWithinTableLayoutPanel(tlpMenu, GetButtonName(page))
         End If
 
-        If b IsNot Nothing Then
-            lblOptionName.Text = b.Text & " Options"
+        If button IsNot Nothing Then
+            lblOptionName.Text = button.Text & " Options"
         Else
             lblOptionName.Text = "Key & Mortice Options"
         End If
     End Sub
 
-    Private Sub cbEnableVerboseLogging_CheckedChanged(ByVal c As Object, ByVal e As EventArgs) Handles cbEnableVerboseLogging.CheckedChanged
+    Private Sub cbEnableVerboseLogging_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbEnableVerboseLogging.CheckedChanged
         If cbEnableVerboseLogging.Checked = True Then
             cbEnableVerboseLogging.ImageIndex = 0
             ' The logger change applies at once. The flag itself is only saved by SaveOptions on
@@ -184,22 +184,22 @@ Public Class FrmOptions
         App.Configuration.Write()
     End Sub
 
-    Private Function FindButtonByPanelWithinTableLayoutPanel(ByVal a As TableLayoutPanel, ByVal c As String) As Button
-        If a Is Nothing Then Return Nothing
-        Return TryCast(FindControl(a, c), Button)
+    Private Function FindButtonByPanelWithinTableLayoutPanel(ByVal panel As TableLayoutPanel, ByVal name As String) As Button
+        If panel Is Nothing Then Return Nothing
+        Return TryCast(FindControl(panel, name), Button)
     End Function
 
     ''' <summary>
     ''' Direct children are searched before any descendants, and the first exact name match wins.
     ''' </summary>
-    Private Function FindControl(ByVal a As Control, ByVal c As String) As Control
-        For Each Ctrl As Control In a.Controls
-            If Ctrl.Name = c Then
+    Private Function FindControl(ByVal parent As Control, ByVal name As String) As Control
+        For Each Ctrl As Control In parent.Controls
+            If Ctrl.Name = name Then
                 Return Ctrl
             End If
         Next
-        For Each Ctrl As Control In a.Controls
-            Dim ctrlMatchControl As Control = FindControl(Ctrl, c)
+        For Each Ctrl As Control In parent.Controls
+            Dim ctrlMatchControl As Control = FindControl(Ctrl, name)
             If ctrlMatchControl IsNot Nothing Then
                 Return ctrlMatchControl
             End If
@@ -207,20 +207,20 @@ Public Class FrmOptions
         Return Nothing
     End Function
 
-    Private Function GetButtonName(ByVal t As TabPage) As String
+    Private Function GetButtonName(ByVal page As TabPage) As String
         ' The reverse mapping, so "tabGeneral" gives "btnGeneral". Only General and Security have
         ' menu buttons, so other pages get Nothing here and take the fallback title.
-        Return "btn" & t.Name.Substring(3)
+        Return "btn" & page.Name.Substring(3)
     End Function
 
-    Private Sub ActivateButton(ByVal b As Button)
+    Private Sub ActivateButton(ByVal button As Button)
         ' The cast requires every control in tlpMenu to be a Button.
         For Each btn As Button In tlpMenu.Controls
             btn.BackColor = SystemColors.Control
         Next
-        If b IsNot Nothing Then
-            b.BackColor = Color.LightGreen
-            ActivateTab(b)
+        If button IsNot Nothing Then
+            button.BackColor = Color.LightGreen
+            ActivateTab(button)
         End If
     End Sub
 
