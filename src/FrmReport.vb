@@ -45,7 +45,7 @@ Public Class FrmReport
         Try
 
 
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 ' Enter and the Search button share JobActive, so only one submission runs at a
                 ' time.
                 If JobActive = False Then
@@ -125,23 +125,17 @@ Public Class FrmReport
                                 newAssetRow.Component = AssetRow.Component
                             Else
                                 Dim sNum As String = ""
-                                Dim sStr As String = ""
                                 ' For non-tube parts the component is all digits of the assembly
                                 ' joined together. For example, "A12B3" gives 123. An assembly
                                 ' with no digits gives 0.
                                 For Each c As Char In AssetRow.Assembly
                                     If Char.IsDigit(c) Then
                                         sNum += c
-                                    Else
-                                        sStr += c
                                     End If
                                 Next
 
 
-                                Dim iNum As Integer = Integer.Parse("0" & sNum)
-
-
-                                newAssetRow.Component = iNum
+                                newAssetRow.Component = Integer.Parse("0" & sNum)
                             End If
                             newAssetRow.Type = switchType
 
@@ -214,7 +208,7 @@ Public Class FrmReport
             Case 15
                 retType = "Unknown"
             Case Else
-                retType = typeId.ToString()
+                retType = typeId
         End Select
         Return retType
     End Function
@@ -259,10 +253,10 @@ Public Class FrmReport
 
 
         Try
-            Dim gviewRow As Integer = Me.gvReportList.RowCount
+            Dim gviewRowCount As Integer = Me.gvReportList.RowCount
 
 
-            If gviewRow > 0 Then
+            If gviewRowCount > 0 Then
                 Dim selectedRowIndexAry() As Integer = Me.gvReportList.GetSelectedRows()
                 ' Only the first selected row is used.
                 Dim selectedRowData As dsTagData.TagDataRow = CType(CType(Me.gvReportList.GetRow(selectedRowIndexAry(0)), DataRowView).Row, dsTagData.TagDataRow)
