@@ -1,6 +1,6 @@
 Imports Westwind.Utilities.Configuration
 ''' <summary>
-''' Config class for this application. Uses Westind.Utilities AppConfiguration
+''' Config class for this application. Uses Westwind.Utilities AppConfiguration
 ''' </summary>
 Public Class AppConfig
     Inherits AppConfiguration
@@ -21,7 +21,7 @@ Public Class AppConfig
     Private Const m_DefaultCoreEndPointName As String = "netTcp_CoreMain"
     Private Const m_DefaultStationName As String = "Tent 1"
 
-    Private Const DefaultG400IPAddress As String = "172.16.0.2"
+    Private Const m_DefaultG400IPAddress As String = "172.16.0.2"
     Private Const m_DefaultG400IPPort As Integer = 10
 
     Private Const m_DefaultPrinterIPAddress As String = "172.16.0.2"
@@ -114,7 +114,7 @@ Public Class AppConfig
         CoreEndPointName = m_DefaultCoreEndPointName
         StationName = m_DefaultStationName
 
-        G400IPAddress = DefaultG400IPAddress
+        G400IPAddress = m_DefaultG400IPAddress
         G400IPPort = m_DefaultG400IPPort
 
         PrinterIPAddress = m_DefaultPrinterIPAddress

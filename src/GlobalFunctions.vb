@@ -19,11 +19,11 @@ Module GlobalFunctions
         Return ReplaceInvalidFileNameChars(inputString, String.Empty)
     End Function
 
-    Public Function ReplaceInvalidFileNameChars(inputString As String, replacementChar As String) As String
+    Public Function ReplaceInvalidFileNameChars(inputString As String, replacement As String) As String
         ' Aggregate starts from inputString and replaces each invalid character in turn. For
         ' example, "a:b" with "_" gives "a_b". A null inputString throws on the first Replace.
         Return System.IO.Path.GetInvalidFileNameChars() _
-        .Aggregate(inputString, Function(current, c) current.Replace(c.ToString(), replacementChar))
+        .Aggregate(inputString, Function(current, c) current.Replace(c.ToString(), replacement))
     End Function
 
     Private Function GetMSSqlConnectionString(serverName As String, databaseName As String, integratedSecurity As Boolean, userName As String, password As String) As String
